@@ -1,0 +1,179 @@
+Partial Class frmAuto2
+    Inherits System.Windows.Forms.Form
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmAuto2))
+        Me.TabControl1 = New System.Windows.Forms.TabControl
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.txtValues1 = New System.Windows.Forms.TextBox
+        Me.txtValues0 = New System.Windows.Forms.TextBox
+        Me.Label1 = New System.Windows.Forms.TextBox
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.cboval0 = New System.Windows.Forms.ComboBox
+        Me.lblValues4 = New System.Windows.Forms.Label
+        Me.lblValues3 = New System.Windows.Forms.Label
+        Me.lblValues1 = New System.Windows.Forms.Label
+        Me.TabPage2 = New System.Windows.Forms.TabPage
+        Me.lblTitle = New System.Windows.Forms.TextBox
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.txtValOP1 = New System.Windows.Forms.TextBox
+        Me.txtValOP0 = New System.Windows.Forms.TextBox
+        Me.lblValO2 = New System.Windows.Forms.Label
+        Me.lblValO1 = New System.Windows.Forms.Label
+        Me.MainMenu1 = New System.Windows.Forms.MainMenu
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem
+        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.MenuItem3 = New System.Windows.Forms.MenuItem
+        Me.IList1 = New System.Windows.Forms.ImageList
+        Me.IList2 = New System.Windows.Forms.ImageList
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(240, 246)
+        Me.TabPage1.Controls.Add(Me.txtValues1)
+        Me.TabPage1.Controls.Add(Me.txtValues0)
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.Panel2)
+        Me.TabPage1.Controls.Add(Me.cboval0)
+        Me.TabPage1.Controls.Add(Me.lblValues4)
+        Me.TabPage1.Controls.Add(Me.lblValues3)
+        Me.TabPage1.Controls.Add(Me.lblValues1)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 4)
+        Me.TabPage1.Size = New System.Drawing.Size(232, 220)
+        Me.TabPage1.Text = "Input"
+        Me.txtValues1.Location = New System.Drawing.Point(134, 114)
+        Me.txtValues1.Size = New System.Drawing.Size(98, 22)
+        Me.txtValues1.Text = ""
+        Me.txtValues0.Location = New System.Drawing.Point(134, 78)
+        Me.txtValues0.Size = New System.Drawing.Size(98, 22)
+        Me.txtValues0.Text = ""
+        Me.Label1.BackColor = System.Drawing.Color.Gainsboro
+        Me.Label1.Location = New System.Drawing.Point(-4, 0)
+        Me.Label1.MaxLength = 30
+        Me.Label1.Multiline = True
+        Me.Label1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.Label1.Size = New System.Drawing.Size(240, 30)
+        Me.Label1.Text = "Model Car Life Size Scale "
+        Me.Label1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Panel2.BackColor = System.Drawing.Color.Black
+        Me.Panel2.Location = New System.Drawing.Point(-33, 30)
+        Me.Panel2.Size = New System.Drawing.Size(298, 3)
+        Me.cboval0.Location = New System.Drawing.Point(134, 42)
+        Me.cboval0.Size = New System.Drawing.Size(98, 22)
+        Me.lblValues4.Location = New System.Drawing.Point(4, 114)
+        Me.lblValues4.Size = New System.Drawing.Size(126, 32)
+        Me.lblValues4.Text = "Life Size Feet (to be scaled) "
+        Me.lblValues3.Location = New System.Drawing.Point(4, 78)
+        Me.lblValues3.Size = New System.Drawing.Size(126, 22)
+        Me.lblValues3.Text = "Model Scale Fraction "
+        Me.lblValues1.Location = New System.Drawing.Point(4, 42)
+        Me.lblValues1.Size = New System.Drawing.Size(126, 22)
+        Me.lblValues1.Text = "Current Model Scale "
+        Me.TabPage2.Controls.Add(Me.lblTitle)
+        Me.TabPage2.Controls.Add(Me.Panel1)
+        Me.TabPage2.Controls.Add(Me.txtValOP1)
+        Me.TabPage2.Controls.Add(Me.txtValOP0)
+        Me.TabPage2.Controls.Add(Me.lblValO2)
+        Me.TabPage2.Controls.Add(Me.lblValO1)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 4)
+        Me.TabPage2.Size = New System.Drawing.Size(232, 220)
+        Me.TabPage2.Text = "Output"
+        Me.lblTitle.BackColor = System.Drawing.Color.Gainsboro
+        Me.lblTitle.Location = New System.Drawing.Point(-4, 0)
+        Me.lblTitle.MaxLength = 30
+        Me.lblTitle.Multiline = True
+        Me.lblTitle.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.lblTitle.Size = New System.Drawing.Size(240, 30)
+        Me.lblTitle.Text = "Model Car Life Size Scale "
+        Me.lblTitle.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.Panel1.BackColor = System.Drawing.Color.Black
+        Me.Panel1.Location = New System.Drawing.Point(-6, 30)
+        Me.Panel1.Size = New System.Drawing.Size(298, 3)
+        Me.txtValOP1.Location = New System.Drawing.Point(132, 86)
+        Me.txtValOP1.Text = ""
+        Me.txtValOP0.Location = New System.Drawing.Point(132, 44)
+        Me.txtValOP0.Text = ""
+        Me.lblValO2.Location = New System.Drawing.Point(2, 86)
+        Me.lblValO2.Size = New System.Drawing.Size(126, 30)
+        Me.lblValO2.Text = "Inches (scale size) "
+        Me.lblValO1.Location = New System.Drawing.Point(2, 44)
+        Me.lblValO1.Size = New System.Drawing.Size(126, 30)
+        Me.lblValO1.Text = "Inches = 1 foot "
+        Me.MainMenu1.MenuItems.Add(Me.MenuItem1)
+        Me.MainMenu1.MenuItems.Add(Me.MenuItem2)
+        Me.MainMenu1.MenuItems.Add(Me.MenuItem3)
+        Me.MenuItem1.Text = "Calc  |"
+        Me.MenuItem2.Text = "Save   |"
+        Me.MenuItem3.Text = "Clear   |"
+        Me.IList1.Images.Add(CType(resources.GetObject("resource"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource1"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource2"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource3"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource4"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource5"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource6"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource7"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource8"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource9"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource10"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource11"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource12"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource13"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource14"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource15"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource16"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource17"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource18"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource19"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource20"), System.Drawing.Image))
+        Me.IList1.Images.Add(CType(resources.GetObject("resource21"), System.Drawing.Image))
+        Me.IList1.ImageSize = New System.Drawing.Size(17, 20)
+        Me.IList2.Images.Add(CType(resources.GetObject("resource22"), System.Drawing.Image))
+        Me.IList2.Images.Add(CType(resources.GetObject("resource23"), System.Drawing.Image))
+        Me.IList2.ImageSize = New System.Drawing.Size(41, 20)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Menu = Me.MainMenu1
+        Me.MinimizeBox = False
+        Me.Text = "Model Car Life Size Scale  - EngCalc"
+
+    End Sub
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ibut0 As EngCalc.PictureButton
+    Friend WithEvents ibut1 As EngCalc.PictureButton
+    Friend WithEvents ibut2 As EngCalc.PictureButton
+    Friend WithEvents ibut3 As EngCalc.PictureButton
+    Friend WithEvents ibut4 As EngCalc.PictureButton
+    Friend WithEvents ibut5 As EngCalc.PictureButton
+    Friend WithEvents ibut6 As EngCalc.PictureButton
+    Friend WithEvents ibut7 As EngCalc.PictureButton
+    Friend WithEvents ibut8 As EngCalc.PictureButton
+    Friend WithEvents ibut9 As EngCalc.PictureButton
+    Friend WithEvents ibutdec As EngCalc.PictureButton
+    Friend WithEvents ibacksp As EngCalc.PictureButton
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents cboval0 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtValOP1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtValOP0 As System.Windows.Forms.TextBox
+    Friend WithEvents lblValues4 As System.Windows.Forms.Label
+    Friend WithEvents lblValues3 As System.Windows.Forms.Label
+    Friend WithEvents lblValues1 As System.Windows.Forms.Label
+    Friend WithEvents lblValO2 As System.Windows.Forms.Label
+    Friend WithEvents lblValO1 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents lblTitle As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtValues1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtValues0 As System.Windows.Forms.TextBox
+    Friend WithEvents IList1 As System.Windows.Forms.ImageList
+    Friend WithEvents IList2 As System.Windows.Forms.ImageList
+End Class
