@@ -170,6 +170,7 @@ Partial Class CalculatorForm
         '
         'CalculatorForm
         '
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblTitle)

@@ -274,6 +274,7 @@ Partial Class frm4SPResistor
         '
         'frm4SPResistor
         '
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.TabControl1)
         Me.Menu = Me.MainMenu1
         Me.MinimizeBox = False

@@ -135,6 +135,7 @@ Partial Class frmAuto2
         Me.IList2.Images.Add(CType(resources.GetObject("resource22"), System.Drawing.Image))
         Me.IList2.Images.Add(CType(resources.GetObject("resource23"), System.Drawing.Image))
         Me.IList2.ImageSize = New System.Drawing.Size(41, 20)
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.TabControl1)
         Me.Menu = Me.MainMenu1
         Me.MinimizeBox = False

@@ -271,6 +271,7 @@ Partial Public Class frmAuto3
         '
         'frmAuto3
         '
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.TabControl1)
         Me.Menu = Me.MainMenu1
         Me.MinimizeBox = False

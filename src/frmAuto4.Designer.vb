@@ -259,6 +259,7 @@ Partial Public Class frmAuto4
         '
         'frmAuto4
         '
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.TabControl1)
         Me.Menu = Me.MainMenu1
         Me.MinimizeBox = False

@@ -287,6 +287,7 @@ Partial Class frmAuto5
         '
         'frmAuto5
         '
+        Me.ClientSize = New System.Drawing.Size(240, 270)
         Me.Controls.Add(Me.TabControl1)
         Me.Menu = Me.MainMenu1
         Me.MinimizeBox = False
