@@ -3,6 +3,10 @@ Partial Class CalculatorForm
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            IList1.Dispose()
+            IList2.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 

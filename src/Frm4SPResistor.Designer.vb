@@ -23,6 +23,11 @@ Partial Class frm4SPResistor
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            IList1.Dispose()
+            IList2.Dispose()
+            IList3.Dispose()
+        End If
         MyBase.Dispose(disposing)
 
     End Sub

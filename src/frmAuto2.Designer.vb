@@ -2,6 +2,10 @@ Partial Class frmAuto2
     Inherits System.Windows.Forms.Form
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            IList1.Dispose()
+            IList2.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 

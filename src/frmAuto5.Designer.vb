@@ -19,6 +19,10 @@ Partial Class frmAuto5
     Friend WithEvents ibutdec As PictureButton
     Friend WithEvents ibacksp As PictureButton
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            IList1.Dispose()
+            IList2.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
