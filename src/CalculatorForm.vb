@@ -581,7 +581,7 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub CalculatorForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 
 End Class

@@ -464,7 +464,7 @@ Public Class frm4SPResistor
     End Sub
 
     Private Sub frm4SPResistor_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 
 End Class

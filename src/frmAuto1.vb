@@ -406,7 +406,7 @@ Public Class frmAuto1
     End Sub
 
     Private Sub frmAuto1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 
 End Class

@@ -659,6 +659,6 @@ Public Class frmAuto3
     End Sub
 
     Private Sub frmAuto3_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 End Class

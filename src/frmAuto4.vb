@@ -404,6 +404,6 @@ Public Class frmAuto4
     End Sub
 
     Private Sub frmAuto4_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 End Class

@@ -380,6 +380,6 @@ Public Class frmAuto5
     End Sub
 
     Private Sub frmAuto5_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
+        e.Cancel = False
     End Sub
 End Class
