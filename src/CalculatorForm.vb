@@ -534,13 +534,15 @@ Public Class CalculatorForm
 
     ''' <summary>
     ''' Only the boxes are emptied, and the Iput fields keep their values. Boxes 2 to 4 handle
-    ''' TextChanged, so the keypad target ends on the last of them that held text.
+    ''' TextChanged, which moves the keypad target, so the target is put back afterwards.
     ''' </summary>
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        Dim bytKeep As Byte = bytCntrIndex1
         txtValues1.Text = ""
         txtValues2.Text = ""
         txtValues3.Text = ""
         txtValues4.Text = ""
+        bytCntrIndex1 = bytKeep
 
     End Sub
 

@@ -418,9 +418,13 @@ Public Class frm4SPResistor
     End Sub
 
     Private Sub butclear1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butclear1.Click
+        ' Clearing raises TextChanged on txtValuesN0 and txtValuesN1, which moves the keypad
+        ' target, so the target is put back afterwards.
+        Dim bytKeep As Byte = bytCntrIndex1
         txtValuesN0.Text = ""
         txtValuesN1.Text = ""
         txtValuesN2.Text = ""
+        bytCntrIndex1 = bytKeep
     End Sub
 
     ''' <summary>

@@ -383,6 +383,9 @@ Public Class frmAuto1
     ''' Clears inputs and outputs only. The keypad target and lblTitle keep their values.
     ''' </summary>
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        ' Clearing raises TextChanged on txtValues1 and txtValues2, which moves the keypad target,
+        ' so the target is put back afterwards.
+        Dim bytKeep As Byte = bytCntrIndex1
         Me.txtValues0.Text = ""
         Me.txtValues1.Text = ""
         Me.txtValues2.Text = ""
@@ -390,6 +393,7 @@ Public Class frmAuto1
         Me.txtValOP1.Text = ""
         Me.txtValOP2.Text = ""
         Me.txtValOP3.Text = ""
+        bytCntrIndex1 = bytKeep
     End Sub
 
     Private Sub TabPage1_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.EnabledChanged

@@ -346,12 +346,14 @@ Public Class frmAuto2
     ''' Only the entered and computed values are cleared. The selected model scale is kept.
     ''' </summary>
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Dim bytKeep As Byte = bytCntrIndex1
         txtValues0.Text = ""
         ' If txtValues1 held text, clearing it raises its TextChanged event. That sets
-        ' bytCntrIndex1 to 2, so the keypad then writes into txtValues1.
+        ' bytCntrIndex1 to 2, so the keypad target is put back afterwards.
         txtValues1.Text = ""
         txtValOP0.Text = ""
         txtValOP1.Text = ""
+        bytCntrIndex1 = bytKeep
     End Sub
 
     Private Sub TabPage1_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.EnabledChanged

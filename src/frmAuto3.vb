@@ -617,12 +617,14 @@ Public Class frmAuto3
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
 
         ' Clearing fires TextChanged on txtValues1 and txtValues2 when they held text, which moves
-        ' the keypad target to box 2 or 3. The combo selections are kept, so picking the same
-        ' model again does not refill the mileage.
+        ' the keypad target to box 2 or 3, so the target is put back afterwards. The combo
+        ' selections are kept, so picking the same model again does not refill the mileage.
+        Dim bytKeep As Byte = bytCntrIndex1
         Me.txtValues0.Text = ""
         Me.txtValues1.Text = ""
         Me.txtValues2.Text = ""
         Me.txtValOP0.Text = ""
+        bytCntrIndex1 = bytKeep
 
     End Sub
 

@@ -382,13 +382,15 @@ Public Class frmAuto4
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        ' Changing the text of txtValues1-3 fires their TextChanged handlers. So after Clear, the
-        ' keypad targets the last of those fields whose text actually changed.
+        ' Changing the text of txtValues1-3 fires their TextChanged handlers, which move the
+        ' keypad target, so the target is put back afterwards.
+        Dim bytKeep As Byte = bytCntrIndex1
         txtValues0.Text = ""
         txtValues1.Text = ""
         txtValues2.Text = ""
         txtValues3.Text = ""
         txtValOP0.Text = ""
+        bytCntrIndex1 = bytKeep
     End Sub
 
     Private Sub TabPage1_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.EnabledChanged

@@ -360,15 +360,17 @@ Public Class frmAuto5
         End If
     End Sub
     ''' <summary>
-    ''' Each cleared field that was not already empty raises TextChanged. After this runs, the
-    ''' keypad usually points at txtValues3 until another field gets focus.
+    ''' Each cleared field that was not already empty raises TextChanged, which moves the keypad
+    ''' target, so the target is put back afterwards.
     ''' </summary>
     Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Dim bytKeep As Byte = bytCntrIndex1
         txtValues0.Text = ""
         txtValues1.Text = ""
         txtValues2.Text = ""
         txtValues3.Text = ""
         txtValOP0.Text = ""
+        bytCntrIndex1 = bytKeep
 
     End Sub
     Private Sub TabPage1_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.EnabledChanged
