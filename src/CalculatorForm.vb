@@ -269,6 +269,7 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub txtValues1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues1.KeyPress
+        KeyAscii = Asc(e.KeyChar)
 
         bytCntrIndex1 = 1
 
@@ -278,6 +279,7 @@ Public Class CalculatorForm
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
 
 
     End Sub
@@ -311,6 +313,7 @@ Public Class CalculatorForm
 
 
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Const str As String = "0123456789.-"
         If KeyAscii > 26 Then
@@ -318,6 +321,7 @@ Public Class CalculatorForm
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub txtValues4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues4.TextChanged
@@ -332,6 +336,7 @@ Public Class CalculatorForm
     End Sub
 
     Private Sub txtValues4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues4.KeyPress
+        KeyAscii = Asc(e.KeyChar)
 
         bytCntrIndex1 = 4
         Const str As String = "0123456789.-"
@@ -340,6 +345,7 @@ Public Class CalculatorForm
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
 
     End Sub
 

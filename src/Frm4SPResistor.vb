@@ -309,6 +309,7 @@ Public Class frm4SPResistor
     End Sub
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
         Const cascii As String = "0123456789.-"
         If KeyAscii > 26 Then
@@ -316,6 +317,7 @@ Public Class frm4SPResistor
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>
@@ -347,6 +349,7 @@ Public Class frm4SPResistor
     End Sub
 
     Private Sub txtValuesN1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValuesN1.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Const cascii As String = "0123456789.-"
         If KeyAscii > 26 Then
@@ -354,6 +357,7 @@ Public Class frm4SPResistor
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
 
     End Sub
 

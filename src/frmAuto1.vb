@@ -316,6 +316,7 @@ Public Class frmAuto1
     End Sub
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
         Dim strKeyAscii As String
         strKeyAscii = "0123456789.-"
@@ -327,6 +328,7 @@ Public Class frmAuto1
             If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
 
     End Sub
 
@@ -366,6 +368,7 @@ Public Class frmAuto1
     End Sub
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Dim strKeyAscii As String
         strKeyAscii = "0123456789.-"
@@ -377,6 +380,7 @@ Public Class frmAuto1
             If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>

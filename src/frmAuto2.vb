@@ -295,6 +295,7 @@ Public Class frmAuto2
         End If
     End Sub
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
         Dim Validval As String
         Validval = "0123456789.-"
@@ -303,6 +304,7 @@ Public Class frmAuto2
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     ''' <summary>
     ''' This also fires when text is changed from code, not only from typing.
@@ -332,6 +334,7 @@ Public Class frmAuto2
     End Sub
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Dim Validval As String
         Validval = "0123456789.-"
@@ -340,6 +343,7 @@ Public Class frmAuto2
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     ''' <summary>

@@ -561,6 +561,7 @@ Public Class frmAuto3
     End Sub
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         Dim p As String
         bytCntrIndex1 = 1
         p = "0123456789.-"
@@ -569,6 +570,7 @@ Public Class frmAuto3
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
 
     End Sub
 
@@ -603,6 +605,7 @@ Public Class frmAuto3
     End Sub
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+        KeyAscii = Asc(e.KeyChar)
 
         Dim p As String
         bytCntrIndex1 = 3
@@ -612,6 +615,7 @@ Public Class frmAuto3
                 KeyAscii = 0
             End If
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click

@@ -319,12 +319,14 @@ Public Class frmAuto4
     End Sub
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
         Dim strsc1 As String
         strsc1 = "0123456789.-"
         If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
 
@@ -353,12 +355,14 @@ Public Class frmAuto4
     End Sub
 
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Dim strsc1 As String
         strsc1 = "0123456789.-"
         If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
 
@@ -373,12 +377,14 @@ Public Class frmAuto4
     End Sub
 
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 4
         Dim strsc1 As String
         strsc1 = "0123456789.-"
         If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click

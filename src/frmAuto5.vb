@@ -299,6 +299,7 @@ Public Class frmAuto5
 
     End Sub
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
         Dim strValid As String
         strValid = "0123456789.-"
@@ -306,6 +307,7 @@ Public Class frmAuto5
         If KeyAscii > 26 Then
             If InStr(strValid, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     ''' <summary>
     ''' Any change to this text, including one made by the keypad or by Clear, moves the keypad
@@ -332,6 +334,7 @@ Public Class frmAuto5
         End If
     End Sub
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
         Dim strValid As String
         strValid = "0123456789.-"
@@ -339,6 +342,7 @@ Public Class frmAuto5
         If KeyAscii > 26 Then
             If InStr(strValid, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
@@ -351,6 +355,7 @@ Public Class frmAuto5
         End If
     End Sub
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
+        KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 4
         Dim strValid As String
         strValid = "0123456789.-"
@@ -358,6 +363,7 @@ Public Class frmAuto5
         If KeyAscii > 26 Then
             If InStr(strValid, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+        e.Handled = (KeyAscii = 0)
     End Sub
     ''' <summary>
     ''' Each cleared field that was not already empty raises TextChanged, which moves the keypad

@@ -18,4 +18,15 @@ Public Class MainFormTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TheFirstInputBoxDropsALetterButKeepsADigit()
+        Dim boxes As New Dictionary(Of Integer, Func(Of Form, TextBox)) From {
+            {0, Function(f) DirectCast(f, CalculatorForm).txtValues1}, {4, Function(f) DirectCast(f, frmAuto1).txtValues0},
+            {5, Function(f) DirectCast(f, frmAuto2).txtValues0}, {6, Function(f) DirectCast(f, frmAuto3).txtValues0},
+            {8, Function(f) DirectCast(f, frmAuto5).txtValues0}}
+        For Each entry In boxes
+            OpenEntry(Of Form)(entry.Key, Sub(f) Assert.Equal({False, True}, {KeyKept(entry.Value(f), "a"c), KeyKept(entry.Value(f), "5"c)}))
+        Next
+    End Sub
+
 End Class

@@ -50,6 +50,13 @@ Public Module Ui
         Raise(key, "OnMouseUp", e)
     End Sub
 
+    ''' <summary>A key typed into a box: False when the box's KeyPress handler refuses it.</summary>
+    Public Function KeyKept(ByVal box As TextBox, ByVal ch As Char) As Boolean
+        Dim e As New KeyPressEventArgs(ch)
+        Raise(box, "OnKeyPress", e)
+        Return Not e.Handled
+    End Function
+
     Private Sub Raise(ByVal ctl As Control, ByVal name As String, ByVal e As EventArgs)
         ctl.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(ctl, New Object() {e})
     End Sub
