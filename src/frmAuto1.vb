@@ -125,16 +125,18 @@ Public Class frmAuto1
         ' below.
         Me.txtValOP3.Text = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(HwySped) * System.Math.Cos(0.0174 * System.Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))))))
 
-        ' The difference is not wrapped into 0–360. For example, heading 350 and wind 10 give 340
-        ' rather than 20.
+        ' temp1 is not wrapped, but gain and loss below are symmetric about 180, so 340 and 20
+        ' give the same answer. temp2 is wrapped into -180 to 180: heading 350 and wind 10 give
+        ' 20, not -340.
         temp1 = Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))
-        temp2 = CDbl(CWDir) - CDbl(CmpsDir)
+        temp2 = 180 - (540 - (CDbl(CWDir) - CDbl(CmpsDir))) Mod 360
 
-        ' The side comes only from the sign of wind minus heading. A negative value is "left", a
-        ' positive value is "right", and zero is "none".
+        ' The side comes from the sign of the wrapped wind minus heading. A negative value is
+        ' "left", a positive value below 180 is "right", and zero or 180 (head or tail wind) is
+        ' "none".
         If CDbl(temp2) < 0 Then
             Me.txtValOP0.Text = "left"
-        ElseIf CDbl(temp2) > 0 Then
+        ElseIf CDbl(temp2) > 0 And CDbl(temp2) < 180 Then
             Me.txtValOP0.Text = "right"
         ElseIf CDbl(temp2) = 0 Then
             Me.txtValOP0.Text = "none"
@@ -144,9 +146,8 @@ Public Class frmAuto1
             Me.txtValOP0.Text = "none"
         End If
 
-        ' Differences above 90 up to and including 270 count as "gain". At exactly 90 no branch
-        ' matches, so txtValOP2 keeps its earlier text.
-        If CDbl(temp1) > 90 And CDbl(temp1) <= 270 Then
+        ' Differences from 90 up to and including 270 count as "gain".
+        If CDbl(temp1) >= 90 And CDbl(temp1) <= 270 Then
             Me.txtValOP2.Text = "gain"
         ElseIf CDbl(temp1) < 90 Then
             Me.txtValOP2.Text = "loss"

@@ -22,8 +22,16 @@ Public Class AutoFormTests
     <Fact>
     Public Sub CrosswindFromTheLeftAndBehindIsLeftAndGain()
         OpenEntry(Of frmAuto1)(4, Sub(f)
-                                      Crosswind(f, "300", "100", "20")
+                                      Crosswind(f, "300", "150", "20")
                                       Assert.Equal({"left", "gain"}, {f.txtValOP0.Text, f.txtValOP2.Text})
+                                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CrosswindTakesTheShorterWayRoundTheCompass()
+        OpenEntry(Of frmAuto1)(4, Sub(f)
+                                      Crosswind(f, "350", "10", "20")
+                                      Assert.Equal({"right", "7", "loss"}, {f.txtValOP0.Text, f.txtValOP1.Text, f.txtValOP2.Text})
                                   End Sub)
     End Sub
 
