@@ -372,13 +372,15 @@ Public Class frm4SPResistor
     ''' Example: entries 100 then 100 give a series total of 200 and a parallel total of 50.
     ''' </summary>
     Private Sub butcalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butcalc.Click
-        txtValues1.Text = Val(txtValues1.Text) + Val(txtValues0.Text)
+        ' The totals that are read back with Val are written with a decimal point, whatever the
+        ' locale, because Val stops at a comma.
+        txtValues1.Text = (Val(txtValues1.Text) + Val(txtValues0.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
 
         ' rG counts the resistors added since the last clear. The first one starts the reciprocal
         ' sum instead of adding to it.
         rG += 1
         If rG = 1 Then
-            txtValues2.Text = Val(txtValues0.Text)
+            txtValues2.Text = Val(txtValues0.Text).ToString(Globalization.CultureInfo.InvariantCulture)
             ' pres holds the running sum of 1/R. It is read back from the box just written, so it
             ' matches what is shown.
             pres = 1 / Val(txtValues2.Text)

@@ -15,6 +15,23 @@ Public Class ResistorTests
     End Sub
 
     <Fact>
+    Public Sub RunningTotalsKeepTheirFractionWhereTheLocaleWritesAComma()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            OpenEntry(Of frm4SPResistor)(3, Sub(f)
+                                                f.txtValues0.Text = "0.5"
+                                                Tap(f.butcalc)
+                                                Tap(f.butcalc)
+                                                Assert.Equal("1", f.txtValues1.Text)
+                                                Assert.Equal(0.25, CDbl(f.txtValues2.Text))
+                                            End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SecondParallelResistorFromTheFirstAndTheTotal()
         OpenEntry(Of frm4SPResistor)(3, Sub(f)
                                             f.TabControl1.SelectedIndex = 1
