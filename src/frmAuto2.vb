@@ -155,12 +155,13 @@ Public Class frmAuto2
         If sV0 = "" Or Sv1 = "" Then
             MsgBox("Enter the values")
         Else
-            ' 63360 / 5280 is 12 inches per foot, so this is 12 / (fraction × cb), rounded to a
-            ' whole number. Example: fraction 0.25 with Other (cb 1) gives 12 / 0.25 = 48.
-            txtValOP0.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280)
+            ' 63360 / 5280 is 12 inches per foot, so this is 12 / (fraction × cb), rounded to
+            ' hundredths. Example: fraction 0.25 with Other (cb 1) gives 12 / 0.25 = 48, and
+            ' fraction 1 with Plastic 24 gives 0.5.
+            txtValOP0.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280, 2)
             ' This is the same ratio times the life-size feet. Example: fraction 1, Other, 10 feet
             ' gives 12 × 10 = 120 inches.
-            txtValOP1.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280 * CDbl(Sv1))
+            txtValOP1.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280 * CDbl(Sv1), 2)
             ' The hint appears only when Calc is pressed from the Input tab. After that the Output
             ' tab is selected.
             If TabControl1.SelectedIndex = 0 Then
