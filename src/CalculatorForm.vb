@@ -377,12 +377,13 @@ Public Class CalculatorForm
             Exit Sub
         End If
 
-        ' Blank boxes are skipped so CDbl never meets an empty string. The Iput field of a blank
-        ' box keeps its old value, but each formula below reads only boxes that passed IsNumeric.
-        If Trim(txtValues1.Text) <> "" Then Iput1 = CDbl(Trim(txtValues1.Text))
-        If Trim(txtValues2.Text) <> "" Then Iput2 = CDbl(Trim(txtValues2.Text))
-        If Trim(txtValues3.Text) <> "" Then Iput3 = CDbl(Trim(txtValues3.Text))
-        If Trim(txtValues4.Text) <> "" Then Iput4 = CDbl(Trim(txtValues4.Text))
+        ' Boxes that are blank or hold no number are skipped so CDbl never meets them. The Iput
+        ' field of a skipped box keeps its old value, but each formula below reads only boxes that
+        ' passed IsNumeric.
+        If IsNumeric(txtValues1.Text) Then Iput1 = CDbl(Trim(txtValues1.Text))
+        If IsNumeric(txtValues2.Text) Then Iput2 = CDbl(Trim(txtValues2.Text))
+        If IsNumeric(txtValues3.Text) Then Iput3 = CDbl(Trim(txtValues3.Text))
+        If IsNumeric(txtValues4.Text) Then Iput4 = CDbl(Trim(txtValues4.Text))
         ' With exactly three inputs, only one of these branches can match. The divisions are on
         ' Double, so a zero divisor puts Infinity or NaN in the box instead of raising an
         ' exception.
@@ -433,9 +434,9 @@ Public Class CalculatorForm
             Exit Sub
         End If
 
-        If Trim(txtValues1.Text) <> "" Then Iput1 = CDbl(Trim(txtValues1.Text))
-        If Trim(txtValues2.Text) <> "" Then Iput2 = CDbl(Trim(txtValues2.Text))
-        If Trim(txtValues3.Text) <> "" Then Iput3 = CDbl(Trim(txtValues3.Text))
+        If IsNumeric(txtValues1.Text) Then Iput1 = CDbl(Trim(txtValues1.Text))
+        If IsNumeric(txtValues2.Text) Then Iput2 = CDbl(Trim(txtValues2.Text))
+        If IsNumeric(txtValues3.Text) Then Iput3 = CDbl(Trim(txtValues3.Text))
         If IsNumeric(txtValues1.Text) And IsNumeric(txtValues2.Text) Then
             Iput3 = CDbl(Iput1) / CDbl(Iput2)
             txtValues3.Text = CStr(Iput3)
@@ -491,10 +492,10 @@ Public Class CalculatorForm
         End If
 
 
-        If Trim(txtValues1.Text) <> "" Then Iput1 = CDbl(Trim(txtValues1.Text))
-        If Trim(txtValues2.Text) <> "" Then Iput2 = CDbl(Trim(txtValues2.Text))
-        If Trim(txtValues3.Text) <> "" Then Iput3 = CDbl(Trim(txtValues3.Text))
-        If Trim(txtValues4.Text) <> "" Then Iput4 = CDbl(Trim(txtValues4.Text))
+        If IsNumeric(txtValues1.Text) Then Iput1 = CDbl(Trim(txtValues1.Text))
+        If IsNumeric(txtValues2.Text) Then Iput2 = CDbl(Trim(txtValues2.Text))
+        If IsNumeric(txtValues3.Text) Then Iput3 = CDbl(Trim(txtValues3.Text))
+        If IsNumeric(txtValues4.Text) Then Iput4 = CDbl(Trim(txtValues4.Text))
         ' Example: V = 12 and I = 2 give P = 24 in box 4 and R = 6 in box 3.
         If IsNumeric(txtValues1.Text) And IsNumeric(txtValues2.Text) Then
             Iput4 = CDbl(Iput1) * CDbl(Iput2)

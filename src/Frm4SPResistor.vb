@@ -414,8 +414,12 @@ Public Class frm4SPResistor
     Private Sub butcalc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butcalc1.Click
         Dim multB As Double
         Dim multC As Double
-        ' These are implicit String to Double conversions, not Val. Empty or non-numeric text
-        ' throws here instead of reading as 0.
+        ' These are implicit String to Double conversions, not Val, so empty or non-numeric text
+        ' is refused first instead of reading as 0.
+        If Not IsNumeric(txtValuesN0.Text) Or Not IsNumeric(txtValuesN1.Text) Then
+            MsgBox("Enter the values")
+            Exit Sub
+        End If
         multB = txtValuesN0.Text
         multC = txtValuesN1.Text
         ' If R1 equals Rt the divisor is 0 and the Double result is infinite. If Rt is larger than

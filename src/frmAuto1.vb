@@ -109,9 +109,8 @@ Public Class frmAuto1
         CWDir = Me.txtValues1.Text
         HwySped = Me.txtValues2.Text
 
-        ' Only empty text is rejected here. Text that is not a number still reaches CDbl, which
-        ' throws InvalidCastException.
-        If CmpsDir = "" Or CWDir = "" Or HwySped = "" Then
+        ' Empty text, or text that is not a number, is rejected here before it reaches CDbl.
+        If Not IsNumeric(CmpsDir) Or Not IsNumeric(CWDir) Or Not IsNumeric(HwySped) Then
             MsgBox("Highway heading, Wind direction and Speed are required")
             Return
         End If

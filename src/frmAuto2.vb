@@ -112,7 +112,8 @@ Public Class frmAuto2
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         ' SelectedIndex is stored as a string, and the cases below compare it numerically. Index
-        ' -1, when nothing is selected, matches no case and leaves cb unset.
+        ' -1, when nothing is selected, matches no case and leaves cb unset; the check below
+        ' refuses that.
         Vwire = cboval0.SelectedIndex
         Dim cb As String
         ' Each case index must match the position of the item added in frmAuto2_Load. Reordering
@@ -151,8 +152,9 @@ Public Class frmAuto2
         Dim sV0, Sv1 As String
         sV0 = txtValues0.Text
         Sv1 = txtValues1.Text
-        ' Only empty fields are checked here. Other text goes straight to CDbl.
-        If sV0 = "" Or Sv1 = "" Then
+        ' Empty fields, text that is not a number and a scale left unchosen (cb unset) are
+        ' refused here, before CDbl.
+        If Not IsNumeric(sV0) Or Not IsNumeric(Sv1) Or cb = "" Then
             MsgBox("Enter the values")
         Else
             ' 63360 / 5280 is 12 inches per foot, so this is 12 / (fraction × cb), rounded to

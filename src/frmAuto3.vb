@@ -394,16 +394,16 @@ Public Class frmAuto3
         Vm0 = Me.txtValues0.Text
         Vm1 = Me.txtValues1.Text
         Vm2 = Me.txtValues2.Text
-        ' Only empty boxes are rejected here. A box holding just "." or "-" passes this check and
-        ' reaches CDbl.
-        If ((Vm0 = "") Or (Vm1 = "") Or (Vm2 = "")) Then
+        ' Empty boxes, and boxes holding text that is not a number such as "." or "-", are
+        ' rejected here, before CDbl.
+        If ((Not IsNumeric(Vm0)) Or (Not IsNumeric(Vm1)) Or (Not IsNumeric(Vm2))) Then
             MsgBox("Enter the values")
             Exit Sub
         Else
             ' Annual cost = miles / mpg * price. For example, 12000 miles at 24 mpg and 1.50 per
             ' gallon gives 12000 / 24 * 1.5 = 750. Math.Round rounds halves to the even whole
             ' number, so 62.5 shows as 62. A zero mpg gives an infinite double rather than an
-            ' exception. Text that is not a number makes CDbl throw.
+            ' exception.
             Me.txtValOP0.Text = Math.Round((CDbl(Vm1) / CDbl(Vm0) * CDbl(Vm2)))
         End If
 

@@ -152,13 +152,12 @@ Public Class frmAuto4
         Vahf = txtValues2.Text
         Vahl = txtValues3.Text
 
-        ' Only empty fields are rejected here. Any text that CDbl cannot convert raises an
-        ' exception in the calculation below.
+        ' Empty fields, and text that CDbl cannot convert, are rejected here.
         If Val9 = "" _
-        Or Val0 = "" _
-        Or Vau = "" _
-        Or Vahf = "" _
-        Or Vahl = "" Then
+        Or Not IsNumeric(Val0) _
+        Or Not IsNumeric(Vau) _
+        Or Not IsNumeric(Vahf) _
+        Or Not IsNumeric(Vahl) Then
             MsgBox("Enter the values")
             Exit Sub
         End If

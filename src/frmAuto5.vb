@@ -155,16 +155,15 @@ Public Class frmAuto5
         ScScapRsi6 = txtValues2.Text
         ScScapRsi7 = txtValues3.Text
 
-        ' Only empty text is rejected here, so text made of spaces still goes on to CDbl.
-        If ScCPRsi01 = "" Or ScCCRsi23 = "" Or ScScapRsi4 = "" Or ScScapRsi5 = "" Or ScScapRsi6 = "" Or ScScapRsi7 = "" Then
+        ' Empty text, and text that is not a number, is rejected here before it goes on to CDbl.
+        If ScCPRsi01 = "" Or ScCCRsi23 = "" Or Not IsNumeric(ScScapRsi4) Or Not IsNumeric(ScScapRsi5) Or Not IsNumeric(ScScapRsi6) Or Not IsNumeric(ScScapRsi7) Then
             MsgBox("Enter the values")
         Else
 
             ' Injector size = horsepower * factor / (injectors * flow rate) * Sqrt(old pressure /
             ' new pressure). Example: 300 hp, factor 0.5, 8 injectors and flow rate 0.8 give
-            ' 23.4375; with old 36 and new 49 this is scaled by 6/7 to about 20.09. CDbl raises an
-            ' exception on text that is not a number, such as "." or "-". A zero divisor gives
-            ' Infinity or NaN, and a negative pressure ratio makes Sqrt return NaN.
+            ' 23.4375; with old 36 and new 49 this is scaled by 6/7 to about 20.09. A zero divisor
+            ' gives Infinity or NaN, and a negative pressure ratio makes Sqrt return NaN.
             txtValOP0.Text = CDbl(ScScapRsi4) * CDbl(ScCPRsi01) / (CDbl(ScCCRsi23) * CDbl(ScScapRsi5)) * Sqrt(CDbl(ScScapRsi6) / CDbl(ScScapRsi7))
             ' The hint only appears when Calc is pressed from the Input tab, before the view
             ' switches to Output.

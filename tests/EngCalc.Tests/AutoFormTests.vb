@@ -16,6 +16,8 @@ Public Class AutoFormTests
                                       Assert.Equal({"right", "10", "loss", "17"}, {f.txtValOP0.Text, f.txtValOP1.Text, f.txtValOP2.Text, f.txtValOP3.Text})
                                       Assert.Equal(1, f.TabControl1.SelectedIndex)
                                       Assert.Equal({Hint}, Messages)
+                                      Crosswind(f, "9..0", "120", "20")
+                                      Assert.Equal({Hint, "Highway heading, Wind direction and Speed are required"}, Messages)
                                   End Sub)
     End Sub
 
@@ -67,6 +69,17 @@ Public Class AutoFormTests
                                       f.txtValues1.Text = "10"
                                       f.MenuItem1.PerformClick()
                                       Assert.Equal({"48", "480"}, {f.txtValOP0.Text, f.txtValOP1.Text})
+                                      f.cboval0.SelectedIndex = f.cboval0.Items.IndexOf("Plastic 24")
+                                      f.txtValues0.Text = "1"
+                                      f.MenuItem1.PerformClick()
+                                      Assert.Equal({"0.5", "5"}, {f.txtValOP0.Text, f.txtValOP1.Text})
+                                      f.txtValues0.Text = "a"
+                                      f.MenuItem1.PerformClick()
+                                      f.txtValues0.Text = "1"
+                                      f.cboval0.SelectedIndex = -1
+                                      f.MenuItem1.PerformClick()
+                                      Assert.Equal({Hint, "Enter the values", "Enter the values"}, Messages)
+                                      Assert.Equal({"0.5", "5"}, {f.txtValOP0.Text, f.txtValOP1.Text})
                                   End Sub)
     End Sub
 
@@ -93,6 +106,9 @@ Public Class AutoFormTests
                                       f.txtValues3.Text = "10"
                                       f.MenuItem1.PerformClick()
                                       Assert.Equal(26.91, CDbl(f.txtValOP0.Text), 2)
+                                      f.txtValues1.Text = "2..5"
+                                      f.MenuItem1.PerformClick()
+                                      Assert.Equal({Hint, "Enter the values"}, Messages)
                                   End Sub)
     End Sub
 
@@ -107,6 +123,9 @@ Public Class AutoFormTests
                                       f.txtValues3.Text = "49"
                                       f.MenuItem1.PerformClick()
                                       Assert.Equal(20.09, CDbl(f.txtValOP0.Text), 2)
+                                      f.txtValues1.Text = "."
+                                      f.MenuItem1.PerformClick()
+                                      Assert.Equal({Hint, "Enter the values"}, Messages)
                                   End Sub)
     End Sub
 
@@ -119,6 +138,10 @@ Public Class AutoFormTests
                                       Assert.Equal({"Enter the values"}, Messages)
                                       Assert.Equal("", f.txtValOP0.Text)
                                       Assert.Equal(0, f.TabControl1.SelectedIndex)
+                                      f.txtValues1.Text = "12..000"
+                                      f.MenuItem1.PerformClick()
+                                      Assert.Equal({"Enter the values", "Enter the values"}, Messages)
+                                      Assert.Equal("", f.txtValOP0.Text)
                                   End Sub)
     End Sub
 

@@ -56,4 +56,18 @@ Public Class CalculatorFormTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub EachSolverTakesABoxThatIsNotANumberForTheBlankOne()
+        Dim cases = {New With {.Entry = 0, .Values = {"2", "4", "3", "1..2"}, .Solved = {"2", "4", "3", "6"}},
+                     New With {.Entry = 1, .Values = {"10", "4", "..", ""}, .Solved = {"10", "4", "2.5", ""}},
+                     New With {.Entry = 2, .Values = {"12", "2", "x", ""}, .Solved = {"12", "2", "6", "24"}}}
+        For Each c In cases
+            OpenEntry(Of CalculatorForm)(c.Entry, Sub(f)
+                                                      Fill(f, c.Values)
+                                                      f.MenuItem1.PerformClick()
+                                                      Assert.Equal(c.Solved, {f.txtValues1.Text, f.txtValues2.Text, f.txtValues3.Text, f.txtValues4.Text})
+                                                  End Sub)
+        Next
+    End Sub
+
 End Class

@@ -39,6 +39,9 @@ Public Class ResistorTests
                                             f.txtValuesN1.Text = "200"
                                             Tap(f.butcalc1)
                                             Assert.Equal("600", f.txtValuesN2.Text)
+                                            f.txtValuesN0.Text = ""
+                                            Tap(f.butcalc1)
+                                            Assert.Equal({"Enter the values"}, Messages)
                                         End Sub)
     End Sub
 
