@@ -259,9 +259,9 @@ Public Class CalculatorForm
     Private Sub txtValues1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -273,9 +273,9 @@ Public Class CalculatorForm
 
         bytCntrIndex1 = 1
 
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -292,9 +292,9 @@ Public Class CalculatorForm
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 2
         bytCntrIndex1 = 2
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -303,9 +303,9 @@ Public Class CalculatorForm
     Private Sub txtValues3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 3
         bytCntrIndex1 = 3
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -315,9 +315,9 @@ Public Class CalculatorForm
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -327,9 +327,9 @@ Public Class CalculatorForm
     Private Sub txtValues4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues4.TextChanged
         flgip = 4
         bytCntrIndex1 = 4
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -339,9 +339,9 @@ Public Class CalculatorForm
         KeyAscii = Asc(e.KeyChar)
 
         bytCntrIndex1 = 4
-        Const str As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(str, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

@@ -299,9 +299,9 @@ Public Class frm4SPResistor
         flgip = 1
         bytCntrIndex1 = 1
 
-        Const cascii As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(cascii, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -311,9 +311,9 @@ Public Class frm4SPResistor
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
-        Const cascii As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(cascii, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -326,9 +326,9 @@ Public Class frm4SPResistor
     Private Sub txtValuesN0_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValuesN0.TextChanged
         flgip = 2
         bytCntrIndex1 = 2
-        Const cascii As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(cascii, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -340,9 +340,9 @@ Public Class frm4SPResistor
     Private Sub txtValuesN1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValuesN1.TextChanged
         flgip = 3
         bytCntrIndex1 = 3
-        Const cascii As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(cascii, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -351,9 +351,9 @@ Public Class frm4SPResistor
     Private Sub txtValuesN1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValuesN1.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
-        Const cascii As String = "0123456789.-"
+        Const strValid As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(cascii, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

@@ -302,14 +302,14 @@ Public Class frmAuto1
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim strKeyAscii As String
-        strKeyAscii = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         '--------------------------------------------------------
         'Purpose     :  To validate the KeyAscii and check if its
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -318,14 +318,14 @@ Public Class frmAuto1
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
-        Dim strKeyAscii As String
-        strKeyAscii = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         '--------------------------------------------------------
         'Purpose     :  To validate the KeyAscii and check if its
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
@@ -338,14 +338,14 @@ Public Class frmAuto1
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
         bytCntrIndex1 = 2
-        Dim strKeyAscii As String
-        strKeyAscii = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         '--------------------------------------------------------
         'Purpose     :  To validate the KeyAscii and check if its
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -354,14 +354,14 @@ Public Class frmAuto1
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
         bytCntrIndex1 = 3
-        Dim strKeyAscii As String
-        strKeyAscii = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         '--------------------------------------------------------
         'Purpose     :  To validate the KeyAscii and check if its
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -370,14 +370,14 @@ Public Class frmAuto1
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
-        Dim strKeyAscii As String
-        strKeyAscii = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         '--------------------------------------------------------
         'Purpose     :  To validate the KeyAscii and check if its
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strKeyAscii, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
                 KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)

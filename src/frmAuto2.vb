@@ -289,10 +289,10 @@ Public Class frmAuto2
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim Validval As String
-        Validval = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Validval, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -300,10 +300,10 @@ Public Class frmAuto2
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
-        Dim Validval As String
-        Validval = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Validval, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -315,10 +315,10 @@ Public Class frmAuto2
     Private Sub txtValues1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
         bytCntrIndex1 = 2
-        Dim Validval As String
-        Validval = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Validval, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -327,10 +327,10 @@ Public Class frmAuto2
     Private Sub txtValues2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         flgip = 3
         bytCntrIndex1 = 3
-        Dim Validval As String
-        Validval = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Validval, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -339,10 +339,10 @@ Public Class frmAuto2
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
-        Dim Validval As String
-        Validval = "0123456789.-"
+        Dim strValid As String
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(Validval, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

@@ -549,12 +549,12 @@ Public Class frmAuto3
     ''' not fire again.
     ''' </summary>
     Private Sub txtValues0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues0.Click
-        Dim p As String
+        Dim strValid As String
         flgip = 1
         bytCntrIndex1 = 1
-        p = "0123456789.-"
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(p, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -562,11 +562,11 @@ Public Class frmAuto3
 
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         KeyAscii = Asc(e.KeyChar)
-        Dim p As String
+        Dim strValid As String
         bytCntrIndex1 = 1
-        p = "0123456789.-"
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(p, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -579,12 +579,12 @@ Public Class frmAuto3
     ''' target here.
     ''' </summary>
     Private Sub txtValues1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
-        Dim p As String
+        Dim strValid As String
         flgip = 2
         bytCntrIndex1 = 2
-        p = "0123456789.-"
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(p, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -592,12 +592,12 @@ Public Class frmAuto3
     End Sub
 
     Private Sub txtValues2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
-        Dim p As String
+        Dim strValid As String
         flgip = 3
         bytCntrIndex1 = 3
-        p = "0123456789.-"
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(p, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If
@@ -607,11 +607,11 @@ Public Class frmAuto3
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         KeyAscii = Asc(e.KeyChar)
 
-        Dim p As String
+        Dim strValid As String
         bytCntrIndex1 = 3
-        p = "0123456789.-"
+        strValid = "0123456789.-"
         If KeyAscii > 26 Then
-            If InStr(p, Chr(KeyAscii)) = 0 Then
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then
                 KeyAscii = 0
             End If
         End If

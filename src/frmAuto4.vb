@@ -310,9 +310,9 @@ Public Class frmAuto4
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
         flgip = 1
         bytCntrIndex1 = 1
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
     End Sub
@@ -320,9 +320,9 @@ Public Class frmAuto4
     Private Sub txtValues0_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues0.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 1
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
@@ -336,9 +336,9 @@ Public Class frmAuto4
     Private Sub txtValues1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged
         flgip = 2
         bytCntrIndex1 = 2
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
     End Sub
@@ -346,9 +346,9 @@ Public Class frmAuto4
     Private Sub txtValues2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues2.TextChanged
         flgip = 3
         bytCntrIndex1 = 3
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
     End Sub
@@ -356,9 +356,9 @@ Public Class frmAuto4
     Private Sub txtValues2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues2.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 3
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
@@ -368,9 +368,9 @@ Public Class frmAuto4
     Private Sub txtValues3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtValues3.TextChanged
         flgip = 4
         bytCntrIndex1 = 4
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
     End Sub
@@ -378,9 +378,9 @@ Public Class frmAuto4
     Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         KeyAscii = Asc(e.KeyChar)
         bytCntrIndex1 = 4
-        Dim strsc1 As String
-        strsc1 = "0123456789.-"
-        If KeyAscii > 26 AndAlso InStr(strsc1, Chr(KeyAscii)) = 0 Then
+        Dim strValid As String
+        strValid = "0123456789.-"
+        If KeyAscii > 26 AndAlso InStr(strValid, Chr(KeyAscii)) = 0 Then
             KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
