@@ -142,21 +142,21 @@ Public Class frmAuto5
         ' The engine-type index picks the matching factor from ComboBox1, which sits at x=250, off
         ' the 240-wide tab, so it is never seen. Both lists must keep the same order.
         ComboBox1.SelectedIndex = cboval0.SelectedIndex
-        Dim ScCPRsi01 As String
-        Dim ScCCRsi23 As String
-        Dim ScScapRsi4 As String
-        Dim ScScapRsi5 As String
-        Dim ScScapRsi6 As String
-        Dim ScScapRsi7 As String
-        ScCPRsi01 = ComboBox1.Text
-        ScCCRsi23 = cboval1.Text
-        ScScapRsi4 = txtValues0.Text
-        ScScapRsi5 = txtValues1.Text
-        ScScapRsi6 = txtValues2.Text
-        ScScapRsi7 = txtValues3.Text
+        Dim Bsfc As String
+        Dim InjectorCount As String
+        Dim Horsepower As String
+        Dim FlowRate As String
+        Dim OldPressure As String
+        Dim NewPressure As String
+        Bsfc = ComboBox1.Text
+        InjectorCount = cboval1.Text
+        Horsepower = txtValues0.Text
+        FlowRate = txtValues1.Text
+        OldPressure = txtValues2.Text
+        NewPressure = txtValues3.Text
 
         ' Empty text, and text that is not a number, is rejected here before it goes on to CDbl.
-        If ScCPRsi01 = "" Or ScCCRsi23 = "" Or Not IsNumeric(ScScapRsi4) Or Not IsNumeric(ScScapRsi5) Or Not IsNumeric(ScScapRsi6) Or Not IsNumeric(ScScapRsi7) Then
+        If Bsfc = "" Or InjectorCount = "" Or Not IsNumeric(Horsepower) Or Not IsNumeric(FlowRate) Or Not IsNumeric(OldPressure) Or Not IsNumeric(NewPressure) Then
             MsgBox("Enter the values")
         Else
 
@@ -164,7 +164,7 @@ Public Class frmAuto5
             ' new pressure). Example: 300 hp, factor 0.5, 8 injectors and flow rate 0.8 give
             ' 23.4375; with old 36 and new 49 this is scaled by 6/7 to about 20.09. A zero divisor
             ' gives Infinity or NaN, and a negative pressure ratio makes Sqrt return NaN.
-            txtValOP0.Text = CDbl(ScScapRsi4) * CDbl(ScCPRsi01) / (CDbl(ScCCRsi23) * CDbl(ScScapRsi5)) * Sqrt(CDbl(ScScapRsi6) / CDbl(ScScapRsi7))
+            txtValOP0.Text = CDbl(Horsepower) * CDbl(Bsfc) / (CDbl(InjectorCount) * CDbl(FlowRate)) * Sqrt(CDbl(OldPressure) / CDbl(NewPressure))
             ' The hint only appears when Calc is pressed from the Input tab, before the view
             ' switches to Output.
             If TabControl1.SelectedIndex = 0 Then
@@ -275,15 +275,13 @@ Public Class frmAuto5
         bytCntrIndex1 = 4
     End Sub
     ''' <summary>
-    ''' "12.5" becomes "12.". Empty or whitespace-only text leaves varVal unassigned, so Nothing is
+    ''' "12.5" becomes "12.". Empty or whitespace-only text assigns nothing, so Nothing is
     ''' returned and a field holding only spaces is emptied.
     ''' </summary>
     Private Function MidValBS(ByVal strTxtVal As String) As String
-        Dim varVal As String
         If Len(Trim(strTxtVal)) > 0 Then
-            varVal = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
+            MidValBS = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
         End If
-        Return varVal
     End Function
 
     Private Sub txtValues0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.Click
