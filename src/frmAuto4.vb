@@ -144,20 +144,20 @@ Public Class frmAuto4
         ' The C-factor list is index-aligned with the material list. With no material chosen the
         ' index is -1, so no C-factor is selected and the empty check stops the calculation.
         ComboBox1.SelectedIndex = cboval0.SelectedIndex
-        Dim Val9 As String
-        Dim Val0 As String, Vau As String, Vahf As String, Vahl As String
-        Val9 = ComboBox1.Text
-        Val0 = txtValues0.Text
-        Vau = txtValues1.Text
-        Vahf = txtValues2.Text
-        Vahl = txtValues3.Text
+        Dim CFactor As String
+        Dim FlowRate As String, PipeDiameter As String, PipeLength As String, Elevation As String
+        CFactor = ComboBox1.Text
+        FlowRate = txtValues0.Text
+        PipeDiameter = txtValues1.Text
+        PipeLength = txtValues2.Text
+        Elevation = txtValues3.Text
 
         ' Empty fields, and text that CDbl cannot convert, are rejected here.
-        If Val9 = "" _
-        Or Not IsNumeric(Val0) _
-        Or Not IsNumeric(Vau) _
-        Or Not IsNumeric(Vahf) _
-        Or Not IsNumeric(Vahl) Then
+        If CFactor = "" _
+        Or Not IsNumeric(FlowRate) _
+        Or Not IsNumeric(PipeDiameter) _
+        Or Not IsNumeric(PipeLength) _
+        Or Not IsNumeric(Elevation) Then
             MsgBox("Enter the values")
             Exit Sub
         End If
@@ -168,7 +168,7 @@ Public Class frmAuto4
         ' C=150, Q=100, d=2, L=100 and elevation 10 give a friction loss of about 16.9 ft and a
         ' TDH of about 26.9 ft. A zero diameter or C-factor gives Infinity, because this is Double
         ' arithmetic.
-        txtValOP0.Text = CDbl(Vahl) * 1 / 1 + 0.002083 * ((100 / (CDbl(Val9))) ^ 1.85) * ((CDbl(Val0) * 0.06308352258390108 * 15.852) ^ 1.85) / ((CDbl(Vau) * 25.4 / 25.4) ^ 4.8655) * CDbl(Vahf) * (0.305) / (0.305)
+        txtValOP0.Text = CDbl(Elevation) * 1 / 1 + 0.002083 * ((100 / (CDbl(CFactor))) ^ 1.85) * ((CDbl(FlowRate) * 0.06308352258390108 * 15.852) ^ 1.85) / ((CDbl(PipeDiameter) * 25.4 / 25.4) ^ 4.8655) * CDbl(PipeLength) * (0.305) / (0.305)
 
         ' The hint is shown only when the user calculates from the Input tab. The form then always
         ' switches to the Output tab.
