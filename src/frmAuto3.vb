@@ -43,15 +43,12 @@ Public Class frmAuto3
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        Dim rct As Rectangle
-
         ' The keypad is built after InitializeComponent because the image lists are filled there.
         ' Buttons sit at y = 250, below the 246-pixel tab control. From left to right they are 1
         ' to 9, 0, "." and backspace. Backspace ends at x = 239, which fits a 240-pixel width.
         ibut0 = New PictureButton
         ibut0.Parent = Me
-        rct = New Rectangle(162, 250, 17, 20)
-        ibut0.Bounds = rct
+        ibut0.Bounds = New Rectangle(162, 250, 17, 20)
         ibut0.ForeColor = Color.Black
         ' IList1 holds 22 images in pairs, normal then pressed. Digit 0 uses 0 and 1, digit d uses
         ' 2d and 2d + 1, and "." uses 20 and 21. The 17 x 20 bounds match IList1.ImageSize.
@@ -60,88 +57,77 @@ Public Class frmAuto3
 
         ibut1 = New PictureButton
         ibut1.Parent = Me
-        rct = New Rectangle(0, 250, 17, 20)
-        ibut1.Bounds = rct
+        ibut1.Bounds = New Rectangle(0, 250, 17, 20)
         ibut1.ForeColor = Color.Black
         ibut1.BackgroundImage = IList1.Images(2)
         ibut1.PressedImage = IList1.Images(3)
 
         ibut2 = New PictureButton
         ibut2.Parent = Me
-        rct = New Rectangle(18, 250, 17, 20)
-        ibut2.Bounds = rct
+        ibut2.Bounds = New Rectangle(18, 250, 17, 20)
         ibut2.ForeColor = Color.Black
         ibut2.BackgroundImage = IList1.Images(4)
         ibut2.PressedImage = IList1.Images(5)
 
         ibut3 = New PictureButton
         ibut3.Parent = Me
-        rct = New Rectangle(36, 250, 17, 20)
-        ibut3.Bounds = rct
+        ibut3.Bounds = New Rectangle(36, 250, 17, 20)
         ibut3.ForeColor = Color.Black
         ibut3.BackgroundImage = IList1.Images(6)
         ibut3.PressedImage = IList1.Images(7)
 
         ibut4 = New PictureButton
         ibut4.Parent = Me
-        rct = New Rectangle(54, 250, 17, 20)
-        ibut4.Bounds = rct
+        ibut4.Bounds = New Rectangle(54, 250, 17, 20)
         ibut4.ForeColor = Color.Black
         ibut4.BackgroundImage = IList1.Images(8)
         ibut4.PressedImage = IList1.Images(9)
 
         ibut5 = New PictureButton
         ibut5.Parent = Me
-        rct = New Rectangle(72, 250, 17, 20)
-        ibut5.Bounds = rct
+        ibut5.Bounds = New Rectangle(72, 250, 17, 20)
         ibut5.ForeColor = Color.Black
         ibut5.BackgroundImage = IList1.Images(10)
         ibut5.PressedImage = IList1.Images(11)
 
         ibut6 = New PictureButton
         ibut6.Parent = Me
-        rct = New Rectangle(90, 250, 17, 20)
-        ibut6.Bounds = rct
+        ibut6.Bounds = New Rectangle(90, 250, 17, 20)
         ibut6.ForeColor = Color.Black
         ibut6.BackgroundImage = IList1.Images(12)
         ibut6.PressedImage = IList1.Images(13)
 
         ibut7 = New PictureButton
         ibut7.Parent = Me
-        rct = New Rectangle(108, 250, 17, 20)
-        ibut7.Bounds = rct
+        ibut7.Bounds = New Rectangle(108, 250, 17, 20)
         ibut7.ForeColor = Color.Black
         ibut7.BackgroundImage = IList1.Images(14)
         ibut7.PressedImage = IList1.Images(15)
 
         ibut8 = New PictureButton
         ibut8.Parent = Me
-        rct = New Rectangle(126, 250, 17, 20)
-        ibut8.Bounds = rct
+        ibut8.Bounds = New Rectangle(126, 250, 17, 20)
         ibut8.ForeColor = Color.Black
         ibut8.BackgroundImage = IList1.Images(16)
         ibut8.PressedImage = IList1.Images(17)
 
         ibut9 = New PictureButton
         ibut9.Parent = Me
-        rct = New Rectangle(144, 250, 17, 20)
-        ibut9.Bounds = rct
+        ibut9.Bounds = New Rectangle(144, 250, 17, 20)
         ibut9.ForeColor = Color.Black
         ibut9.BackgroundImage = IList1.Images(18)
         ibut9.PressedImage = IList1.Images(19)
 
         ibutdec = New PictureButton
         ibutdec.Parent = Me
-        rct = New Rectangle(180, 250, 17, 20)
-        ibutdec.Bounds = rct
+        ibutdec.Bounds = New Rectangle(180, 250, 17, 20)
         ibutdec.ForeColor = Color.Black
         ibutdec.BackgroundImage = IList1.Images(20)
         ibutdec.PressedImage = IList1.Images(21)
 
         ibacksp = New PictureButton
         ibacksp.Parent = Me
-        rct = New Rectangle(198, 250, 41, 20)
-        ibacksp.Bounds = rct
+        ibacksp.Bounds = New Rectangle(198, 250, 41, 20)
         ibacksp.ForeColor = Color.Black
         ' IList2 is 41 x 20 to match the wider backspace button.
         ibacksp.BackgroundImage = IList2.Images(0)
@@ -390,13 +376,13 @@ Public Class frmAuto3
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
-        Dim Vm0, Vm1, Vm2 As String
-        Vm0 = Me.txtValues0.Text
-        Vm1 = Me.txtValues1.Text
-        Vm2 = Me.txtValues2.Text
+        Dim MilesPerGallon, AnnualMiles, GasPrice As String
+        MilesPerGallon = Me.txtValues0.Text
+        AnnualMiles = Me.txtValues1.Text
+        GasPrice = Me.txtValues2.Text
         ' Empty boxes, and boxes holding text that is not a number such as "." or "-", are
         ' rejected here, before CDbl.
-        If ((Not IsNumeric(Vm0)) Or (Not IsNumeric(Vm1)) Or (Not IsNumeric(Vm2))) Then
+        If ((Not IsNumeric(MilesPerGallon)) Or (Not IsNumeric(AnnualMiles)) Or (Not IsNumeric(GasPrice))) Then
             MsgBox("Enter the values")
             Exit Sub
         Else
@@ -404,7 +390,7 @@ Public Class frmAuto3
             ' gallon gives 12000 / 24 * 1.5 = 750. Math.Round rounds halves to the even whole
             ' number, so 62.5 shows as 62. A zero mpg gives an infinite double rather than an
             ' exception.
-            Me.txtValOP0.Text = Math.Round((CDbl(Vm1) / CDbl(Vm0) * CDbl(Vm2)))
+            Me.txtValOP0.Text = Math.Round((CDbl(AnnualMiles) / CDbl(MilesPerGallon) * CDbl(GasPrice)))
         End If
 
         ' The hint appears only when Calc is used from the Input tab. The switch to Output comes
@@ -422,10 +408,8 @@ Public Class frmAuto3
     ''' the full value fits. Nothing is copied while the result is empty.
     ''' </summary>
     Private Sub txtValOP0_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValOP0.GotFocus
-        Dim TV As String
         If Len(Me.txtValOP0.Text) > 0 Then
-            TV = Me.lblValO1.Text & " = " & Me.txtValOP0.Text
-            Me.lblTitle.Text = TV
+            Me.lblTitle.Text = Me.lblValO1.Text & " = " & Me.txtValOP0.Text
             Me.txtValOP0.Focus()
         End If
     End Sub
@@ -537,11 +521,9 @@ Public Class frmAuto3
     ''' box empty. Text such as "12 " loses only the trailing space.
     ''' </summary>
     Private Function MidValBS(ByVal strTxtVal As String) As String
-        Dim QtVal As String
         If Len(Trim(strTxtVal)) > 0 Then
-            QtVal = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
+            MidValBS = Mid(strTxtVal, 1, Len(strTxtVal) - 1)
         End If
-        MidValBS = QtVal
     End Function
 
     ''' <summary>
