@@ -2,7 +2,7 @@ Imports System.ComponentModel
 
 Public Class frmAuto2
     Inherits System.Windows.Forms.Form
-    Dim Vwire As String
+    Dim ScaleIndex As String
     Dim bytCntrIndex1 As Byte
     Dim Iput1, KeyAscii As Double
     Dim piMenuLeft, piMenuTop As Double
@@ -112,58 +112,58 @@ Public Class frmAuto2
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         ' SelectedIndex is stored as a string, and the cases below compare it numerically. Index
-        ' -1, when nothing is selected, matches no case and leaves cb unset; the check below
-        ' refuses that.
-        Vwire = cboval0.SelectedIndex
-        Dim cb As String
+        ' -1, when nothing is selected, matches no case and leaves ScaleDenom unset; the check
+        ' below refuses that.
+        ScaleIndex = cboval0.SelectedIndex
+        Dim ScaleDenom As String
         ' Each case index must match the position of the item added in frmAuto2_Load. Reordering
         ' either list without the other pairs a name with the wrong denominator.
-        Select Case Vwire
+        Select Case ScaleIndex
             Case 0
-                cb = 8
+                ScaleDenom = 8
             Case 1
-                cb = 12
+                ScaleDenom = 12
             Case 2
-                cb = 18
+                ScaleDenom = 18
             Case 3
-                cb = 24
+                ScaleDenom = 24
             Case 4
-                cb = 25
+                ScaleDenom = 25
             Case 5
-                cb = 32
+                ScaleDenom = 32
             ' Plastic 32 and Slot 32 share the same denominator.
             Case 6
-                cb = 32
+                ScaleDenom = 32
             Case 7
-                cb = 43
+                ScaleDenom = 43
             Case 8
-                cb = 50
+                ScaleDenom = 50
             Case 9
-                cb = 64
+                ScaleDenom = 64
             Case 10
-                cb = 72
+                ScaleDenom = 72
             Case 11
-                cb = 87.1
+                ScaleDenom = 87.1
             Case 12
                 ' With Other the denominator is 1, so the scale fraction alone sets the ratio.
-                cb = 1
+                ScaleDenom = 1
 
         End Select
-        Dim sV0, Sv1 As String
-        sV0 = txtValues0.Text
-        Sv1 = txtValues1.Text
-        ' Empty fields, text that is not a number and a scale left unchosen (cb unset) are
-        ' refused here, before CDbl.
-        If Not IsNumeric(sV0) Or Not IsNumeric(Sv1) Or cb = "" Then
+        Dim ScaleFraction, LifeSizeFeet As String
+        ScaleFraction = txtValues0.Text
+        LifeSizeFeet = txtValues1.Text
+        ' Empty fields, text that is not a number and a scale left unchosen (ScaleDenom unset)
+        ' are refused here, before CDbl.
+        If Not IsNumeric(ScaleFraction) Or Not IsNumeric(LifeSizeFeet) Or ScaleDenom = "" Then
             MsgBox("Enter the values")
         Else
-            ' 63360 / 5280 is 12 inches per foot, so this is 12 / (fraction × cb), rounded to
-            ' hundredths. Example: fraction 0.25 with Other (cb 1) gives 12 / 0.25 = 48, and
-            ' fraction 1 with Plastic 24 gives 0.5.
-            txtValOP0.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280, 2)
+            ' 63360 / 5280 is 12 inches per foot, so this is 12 / (fraction × ScaleDenom), rounded
+            ' to hundredths. Example: fraction 0.25 with Other (ScaleDenom 1) gives 12 / 0.25 = 48,
+            ' and fraction 1 with Plastic 24 gives 0.5.
+            txtValOP0.Text = Math.Round(63360 / (CDbl(ScaleFraction) * CDbl(ScaleDenom)) / 5280, 2)
             ' This is the same ratio times the life-size feet. Example: fraction 1, Other, 10 feet
             ' gives 12 × 10 = 120 inches.
-            txtValOP1.Text = Math.Round(63360 / (CDbl(sV0) * CDbl(cb)) / 5280 * CDbl(Sv1), 2)
+            txtValOP1.Text = Math.Round(63360 / (CDbl(ScaleFraction) * CDbl(ScaleDenom)) / 5280 * CDbl(LifeSizeFeet), 2)
             ' The hint appears only when Calc is pressed from the Input tab. After that the Output
             ' tab is selected.
             If TabControl1.SelectedIndex = 0 Then
