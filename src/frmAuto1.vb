@@ -100,17 +100,17 @@ Public Class frmAuto1
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
-        Dim temp1, temp2 As String
-        Dim HwySped As String
+        Dim DirDiff, WrappedDiff As String
+        Dim WindSpeed As String
         Dim CWDir, CmpsDir As String
 
 
         CmpsDir = Me.txtValues0.Text
         CWDir = Me.txtValues1.Text
-        HwySped = Me.txtValues2.Text
+        WindSpeed = Me.txtValues2.Text
 
         ' Empty text, or text that is not a number, is rejected here before it reaches CDbl.
-        If Not IsNumeric(CmpsDir) Or Not IsNumeric(CWDir) Or Not IsNumeric(HwySped) Then
+        If Not IsNumeric(CmpsDir) Or Not IsNumeric(CWDir) Or Not IsNumeric(WindSpeed) Then
             MsgBox("Highway heading, Wind direction and Speed are required")
             Return
         End If
@@ -118,39 +118,39 @@ Public Class frmAuto1
         ' Crosswind = |speed × sin(0.0174 × |wind − heading|)|, where 0.0174 converts degrees to
         ' radians. For example, speed 20, heading 90 and wind 120 give a difference of 30,
         ' sin(0.522) ≈ 0.499, and 20 × 0.499 ≈ 9.97, which shows as 10.
-        Me.txtValOP1.Text = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(HwySped) * System.Math.Sin(0.0174 * System.Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))))))
+        Me.txtValOP1.Text = System.Math.Round(System.Math.Abs(CDbl(WindSpeed) * System.Math.Sin(0.0174 * System.Math.Abs(CDbl(CWDir) - CDbl(CmpsDir)))))
         ' Along-road component uses cos of the same angle. For the same example, 20 × cos(0.522) ≈
         ' 17.34, which shows as 17. Abs drops the sign, so gain or loss is decided separately
         ' below.
-        Me.txtValOP3.Text = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(HwySped) * System.Math.Cos(0.0174 * System.Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))))))
+        Me.txtValOP3.Text = System.Math.Round(System.Math.Abs(CDbl(WindSpeed) * System.Math.Cos(0.0174 * System.Math.Abs(CDbl(CWDir) - CDbl(CmpsDir)))))
 
-        ' temp1 is not wrapped, but gain and loss below are symmetric about 180, so 340 and 20
-        ' give the same answer. temp2 is wrapped into -180 to 180: heading 350 and wind 10 give
-        ' 20, not -340.
-        temp1 = Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))
-        temp2 = 180 - (540 - (CDbl(CWDir) - CDbl(CmpsDir))) Mod 360
+        ' DirDiff is not wrapped, but gain and loss below are symmetric about 180, so 340 and 20
+        ' give the same answer. WrappedDiff is wrapped into -180 to 180: heading 350 and wind 10
+        ' give 20, not -340.
+        DirDiff = Math.Abs(CDbl(CWDir) - CDbl(CmpsDir))
+        WrappedDiff = 180 - (540 - (CDbl(CWDir) - CDbl(CmpsDir))) Mod 360
 
         ' The side comes from the sign of the wrapped wind minus heading. A negative value is
         ' "left", a positive value below 180 is "right", and zero or 180 (head or tail wind) is
         ' "none".
-        If CDbl(temp2) < 0 Then
+        If CDbl(WrappedDiff) < 0 Then
             Me.txtValOP0.Text = "left"
-        ElseIf CDbl(temp2) > 0 And CDbl(temp2) < 180 Then
+        ElseIf CDbl(WrappedDiff) > 0 And CDbl(WrappedDiff) < 180 Then
             Me.txtValOP0.Text = "right"
-        ElseIf CDbl(temp2) = 0 Then
+        ElseIf CDbl(WrappedDiff) = 0 Then
             Me.txtValOP0.Text = "none"
-        ElseIf CDbl(temp2) = 360 Then
+        ElseIf CDbl(WrappedDiff) = 360 Then
             Me.txtValOP0.Text = "none"
-        ElseIf CDbl(temp2) = 180 Then
+        ElseIf CDbl(WrappedDiff) = 180 Then
             Me.txtValOP0.Text = "none"
         End If
 
         ' Differences from 90 up to and including 270 count as "gain".
-        If CDbl(temp1) >= 90 And CDbl(temp1) <= 270 Then
+        If CDbl(DirDiff) >= 90 And CDbl(DirDiff) <= 270 Then
             Me.txtValOP2.Text = "gain"
-        ElseIf CDbl(temp1) < 90 Then
+        ElseIf CDbl(DirDiff) < 90 Then
             Me.txtValOP2.Text = "loss"
-        ElseIf CDbl(temp1) > 270 Then
+        ElseIf CDbl(DirDiff) > 270 Then
             Me.txtValOP2.Text = "loss"
         End If
         ' The hint appears only when Calc is used from the Input tab. The form then always moves
@@ -309,7 +309,7 @@ Public Class frmAuto1
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -325,7 +325,7 @@ Public Class frmAuto1
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then _
                 KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
@@ -345,7 +345,7 @@ Public Class frmAuto1
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -361,7 +361,7 @@ Public Class frmAuto1
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then _
                 KeyAscii = 0
         End If
 
@@ -377,7 +377,7 @@ Public Class frmAuto1
         '               0-9, - , .
         '--------------------------------------------------------
         If KeyAscii > 26 Then
-            If InStr(strValid, Chr(CInt(KeyAscii))) = 0 Then _
+            If InStr(strValid, Chr(KeyAscii)) = 0 Then _
                 KeyAscii = 0
         End If
         e.Handled = (KeyAscii = 0)
