@@ -388,20 +388,20 @@ Public Class CalculatorForm
         ' Double, so a zero divisor puts Infinity or NaN in the box instead of raising an
         ' exception.
         If IsNumeric(txtValues1.Text) And IsNumeric(txtValues2.Text) And IsNumeric(txtValues3.Text) Then
-            Iput4 = CDbl(Iput2) / CDbl(Iput1) * CDbl(Iput3)
+            Iput4 = Iput2 / Iput1 * Iput3
             txtValues4.Text = CStr(Iput4)
             Exit Sub
         ElseIf IsNumeric(txtValues1.Text) = True And IsNumeric(txtValues3.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput2 = CDbl(Iput4) / CDbl(Iput3) * CDbl(Iput1)
+            Iput2 = Iput4 / Iput3 * Iput1
             txtValues2.Text = CStr(Iput2)
             Exit Sub
         ElseIf IsNumeric(txtValues1.Text) = True And IsNumeric(txtValues2.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput3 = CDbl(Iput4) * CDbl(Iput1) / CDbl(Iput2)
+            Iput3 = Iput4 * Iput1 / Iput2
             txtValues3.Text = CStr(Iput3)
 
             Exit Sub
         ElseIf IsNumeric(txtValues2.Text) = True And IsNumeric(txtValues3.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput1 = CDbl(Iput2) * (Iput3 / Iput4)
+            Iput1 = Iput2 * (Iput3 / Iput4)
             txtValues1.Text = CStr(Iput1)
 
             Exit Sub
@@ -438,15 +438,15 @@ Public Class CalculatorForm
         If IsNumeric(txtValues2.Text) Then Iput2 = CDbl(Trim(txtValues2.Text))
         If IsNumeric(txtValues3.Text) Then Iput3 = CDbl(Trim(txtValues3.Text))
         If IsNumeric(txtValues1.Text) And IsNumeric(txtValues2.Text) Then
-            Iput3 = CDbl(Iput1) / CDbl(Iput2)
+            Iput3 = Iput1 / Iput2
             txtValues3.Text = CStr(Iput3)
             Exit Sub
         ElseIf IsNumeric(txtValues1.Text) = True And IsNumeric(txtValues3.Text) = True Then
-            Iput2 = CDbl(Iput1) / CDbl(Iput3)
+            Iput2 = Iput1 / Iput3
             txtValues2.Text = CStr(Iput2)
             Exit Sub
         ElseIf IsNumeric(txtValues2.Text) = True And IsNumeric(txtValues3.Text) = True Then
-            Iput1 = CDbl(Iput3) * CDbl(Iput2)
+            Iput1 = Iput3 * Iput2
             txtValues1.Text = CStr(Iput1)
             Exit Sub
         Else
@@ -498,38 +498,38 @@ Public Class CalculatorForm
         If IsNumeric(txtValues4.Text) Then Iput4 = CDbl(Trim(txtValues4.Text))
         ' Example: V = 12 and I = 2 give P = 24 in box 4 and R = 6 in box 3.
         If IsNumeric(txtValues1.Text) And IsNumeric(txtValues2.Text) Then
-            Iput4 = CDbl(Iput1) * CDbl(Iput2)
-            Iput3 = CDbl(Iput1) / CDbl(Iput2)
+            Iput4 = Iput1 * Iput2
+            Iput3 = Iput1 / Iput2
             txtValues4.Text = CStr(Iput4)
             txtValues3.Text = CStr(Iput3)
             Exit Sub
         ElseIf IsNumeric(txtValues1.Text) = True And IsNumeric(txtValues3.Text) = True Then
-            Iput2 = CDbl(Iput1) / CDbl(Iput3)
-            Iput4 = CDbl(Iput1 ^ 2) / CDbl(Iput3)
+            Iput2 = Iput1 / Iput3
+            Iput4 = Iput1 ^ 2 / Iput3
             txtValues2.Text = CStr(Iput2)
             txtValues4.Text = CStr(Iput4)
             Exit Sub
         ElseIf IsNumeric(txtValues1.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput2 = CDbl(Iput4) / CDbl(Iput1)
-            Iput3 = CDbl(Iput1 ^ 2) / CDbl(Iput4)
+            Iput2 = Iput4 / Iput1
+            Iput3 = Iput1 ^ 2 / Iput4
             txtValues2.Text = CStr(Iput2)
             txtValues3.Text = CStr(Iput3)
             Exit Sub
         ElseIf IsNumeric(txtValues2.Text) = True And IsNumeric(txtValues3.Text) = True Then
-            Iput1 = CDbl(Iput2) * CDbl(Iput3)
-            Iput4 = CDbl(Iput2 ^ 2) * CDbl(Iput3)
+            Iput1 = Iput2 * Iput3
+            Iput4 = Iput2 ^ 2 * Iput3
             txtValues1.Text = CStr(Iput1)
             txtValues4.Text = CStr(Iput4)
             Exit Sub
         ElseIf IsNumeric(txtValues3.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput1 = CDbl(Math.Sqrt(Iput4 * Iput3))
-            Iput2 = CDbl(Math.Sqrt(Iput4 / Iput3))
+            Iput1 = Math.Sqrt(Iput4 * Iput3)
+            Iput2 = Math.Sqrt(Iput4 / Iput3)
             txtValues1.Text = CStr(Iput1)
             txtValues2.Text = CStr(Iput2)
             Exit Sub
         ElseIf IsNumeric(txtValues2.Text) = True And IsNumeric(txtValues4.Text) = True Then
-            Iput1 = CDbl(Iput4) / CDbl(Iput2)
-            Iput2 = CDbl(Iput4) / CDbl(Iput2 ^ 2)
+            Iput1 = Iput4 / Iput2
+            Iput2 = Iput4 / Iput2 ^ 2
             txtValues1.Text = CStr(Iput1)
             txtValues3.Text = CStr(Iput2)
             Exit Sub
