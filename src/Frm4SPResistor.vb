@@ -11,8 +11,8 @@ Public Class frm4SPResistor
     Dim piMenuLeft As Double
     Dim piMenuTop As Double
     Dim flgip As Integer
-    Dim rG As Double
-    Dim pres As Double
+    Dim ResCount As Double
+    Dim RecipSum As Double
     Dim I As Integer
     Dim flap11 As String = 0
     Dim hp As New frmHelp
@@ -376,35 +376,35 @@ Public Class frm4SPResistor
         ' locale, because Val stops at a comma.
         txtValues1.Text = (Val(txtValues1.Text) + Val(txtValues0.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
 
-        ' rG counts the resistors added since the last clear. The first one starts the reciprocal
-        ' sum instead of adding to it.
-        rG += 1
-        If rG = 1 Then
+        ' ResCount counts the resistors added since the last clear. The first one starts the
+        ' reciprocal sum instead of adding to it.
+        ResCount += 1
+        If ResCount = 1 Then
             txtValues2.Text = Val(txtValues0.Text).ToString(Globalization.CultureInfo.InvariantCulture)
-            ' pres holds the running sum of 1/R. It is read back from the box just written, so it
-            ' matches what is shown.
-            pres = 1 / Val(txtValues2.Text)
+            ' RecipSum holds the running sum of 1/R. It is read back from the box just written, so
+            ' it matches what is shown.
+            RecipSum = 1 / Val(txtValues2.Text)
         Else
-            Dim multB As Double
+            Dim NewRecipSum As Double
             ' A 0 entry makes its reciprocal infinite for Double, and every later parallel total
             ' then shows 0.
-            multB = pres + 1 / Val(txtValues0.Text)
-            pres = Val(multB)
-            txtValues2.Text = 1 / multB
+            NewRecipSum = RecipSum + 1 / Val(txtValues0.Text)
+            RecipSum = Val(NewRecipSum)
+            txtValues2.Text = 1 / NewRecipSum
         End If
 
     End Sub
 
     ''' <summary>
-    ''' rG and pres must be reset with the boxes. Otherwise the next entry would be folded into the
-    ''' old parallel sum.
+    ''' ResCount and RecipSum must be reset with the boxes. Otherwise the next entry would be folded
+    ''' into the old parallel sum.
     ''' </summary>
     Private Sub butclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butclear.Click
         txtValues0.Text = ""
         txtValues1.Text = ""
         txtValues2.Text = ""
-        rG = 0
-        pres = 0
+        ResCount = 0
+        RecipSum = 0
     End Sub
 
     ''' <summary>
@@ -412,19 +412,19 @@ Public Class frm4SPResistor
     ''' 60000/100 = 600.
     ''' </summary>
     Private Sub butcalc1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butcalc1.Click
-        Dim multB As Double
-        Dim multC As Double
+        Dim R1 As Double
+        Dim RTotal As Double
         ' These are implicit String to Double conversions, not Val, so empty or non-numeric text
         ' is refused first instead of reading as 0.
         If Not IsNumeric(txtValuesN0.Text) Or Not IsNumeric(txtValuesN1.Text) Then
             MsgBox("Enter the values")
             Exit Sub
         End If
-        multB = txtValuesN0.Text
-        multC = txtValuesN1.Text
-        ' If R1 equals Rt the divisor is 0 and the Double result is infinite. If Rt is larger than
-        ' R1 the result is negative.
-        txtValuesN2.Text = multB * multC / (multB - multC)
+        R1 = txtValuesN0.Text
+        RTotal = txtValuesN1.Text
+        ' If R1 equals RTotal the divisor is 0 and the Double result is infinite. If RTotal is
+        ' larger than R1 the result is negative.
+        txtValuesN2.Text = R1 * RTotal / (R1 - RTotal)
     End Sub
 
     Private Sub butclear1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butclear1.Click
