@@ -15,7 +15,7 @@ Public Class CalculatorForm
     Dim Iput4 As Double
     Dim flgip As Integer
     Dim flag As Integer
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
 
     Friend WithEvents ibut0 As PictureButton
     Public Sub New()
@@ -581,7 +581,7 @@ Public Class CalculatorForm
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Try
-            flap11 = 1
+            flgHelp = 1
             Dim pfrm As New EngCalc.frmHelp
             pfrm.Show()
         Catch

@@ -14,7 +14,7 @@ Public Class frm4SPResistor
     Dim ResCount As Double
     Dim RecipSum As Double
     Dim I As Integer
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp
 
     Public Sub New()
@@ -473,7 +473,7 @@ Public Class frm4SPResistor
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
     End Sub
 

@@ -404,12 +404,12 @@ Public Class frmAuto1
 
     End Sub
 
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp
     Dim Vwire As String
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class frmAuto2
     Dim Iput1, KeyAscii As Double
     Dim piMenuLeft, piMenuTop As Double
     Dim flgip As Integer
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp
 
     Public Sub New()
@@ -368,7 +368,7 @@ Public Class frmAuto2
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
     End Sub
 

@@ -18,7 +18,7 @@ Public Class frmAuto3
     Dim piMenuLeft As Double
     Dim piMenuTop As Double
     Dim flgip As Integer
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp
 
     Friend WithEvents ibut0 As EngCalc.PictureButton
@@ -641,7 +641,7 @@ Public Class frmAuto3
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
 
     End Sub

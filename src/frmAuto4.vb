@@ -402,11 +402,11 @@ Public Class frmAuto4
     End Sub
 
 
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
     End Sub
 

@@ -8,7 +8,7 @@ Public Class frmAuto5
     Dim piMenuLeft As Double
     Dim piMenuTop As Double
     Dim flgip As Integer
-    Dim flap11 As String = 0
+    Dim flgHelp As String = 0
     Dim hp As New frmHelp()
     Public Sub New()
         MyBase.New()
@@ -380,7 +380,7 @@ Public Class frmAuto5
 
     End Sub
     Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        flap11 = 1
+        flgHelp = 1
         hp.Show()
     End Sub
 
